@@ -4,7 +4,7 @@ Public Class Form1
     ''' Holds a unit prefix ("p", "n", "μ", "m"), the same prefix after "0" meaning one extra zero
     ''' digit, or "E" for input that cannot be read.
     ''' </summary>
-    Dim VyslKonc As String
+    Dim VyslKonc As String = "E"
     ''' <summary>
     ''' True shows the value in plain farads. Each click on Label1 toggles it.
     ''' </summary>

@@ -58,6 +58,10 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ClickOnResultSwitchesToFaradsAndBack()
+        ' Before any text is typed the result stays "= N/A" both ways.
+        Raise(Form.Controls("Label1"), "OnClick", EventArgs.Empty)
+        Raise(Form.Controls("Label1"), "OnClick", EventArgs.Empty)
+        Assert.Equal("= N/A", Form.Controls("Label1").Text)
         Vysledek("222")
         Raise(Form.Controls("Label1"), "OnClick", EventArgs.Empty)
         Assert.Equal("= 2.2E-09F", Form.Controls("Label1").Text)
