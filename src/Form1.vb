@@ -9,19 +9,24 @@ Public Class Form1
     ''' True shows the value in plain farads. Each click on Label1 toggles it.
     ''' </summary>
     Dim VyslNapis As Boolean
+    ''' <summary>
+    ''' The two weights of the labels Label2 to Label4, made once and reused on every mouse move.
+    ''' </summary>
+    Dim PismoTucne As New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+    Dim PismoNormalni As New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
 #Region "Nápověda"
     Private Sub Label2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label2.MouseMove
-        Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Label2.Font = PismoTucne
     End Sub
 #End Region
 #Region "O programu"
     Private Sub Label3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label3.MouseMove
-        Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Label3.Font = PismoTucne
     End Sub
 #End Region
 #Region "Konec"
     Private Sub Label4_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label4.MouseMove
-        Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Label4.Font = PismoTucne
     End Sub
 #End Region
 #Region "Zpět"
@@ -30,9 +35,9 @@ Public Class Form1
     ''' the bold hover effect.
     ''' </summary>
     Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
-        Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
-        Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
-        Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
+        Label2.Font = PismoNormalni
+        Label3.Font = PismoNormalni
+        Label4.Font = PismoNormalni
     End Sub
 #End Region
 #Region "TextBox"

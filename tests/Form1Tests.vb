@@ -76,6 +76,11 @@ Public Class Form1Tests
         Assert.True(Form.Controls("Label2").Font.Bold)
         Raise(Form, "OnMouseMove", Pohyb)
         Assert.False(Form.Controls("Label2").Font.Bold)
+        ' Later moves reuse the same two fonts instead of making new ones.
+        Dim Pismo As System.Drawing.Font = Form.Controls("Label2").Font
+        Raise(Form.Controls("Label2"), "OnMouseMove", Pohyb)
+        Raise(Form, "OnMouseMove", Pohyb)
+        Assert.Same(Pismo, Form.Controls("Label2").Font)
     End Sub
 
     <Fact>
