@@ -97,7 +97,7 @@ Public Class Form1
         TextBox1.Text = VyslText
     End Sub
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
-        Dim Delka As Integer = Val(TextBox1.TextLength)
+        Dim Delka As Integer = TextBox1.TextLength
         Dim Text1 As String = TextBox1.Text
         Dim Nasel0n As Boolean = False
         Dim Nasel1n As Integer = 0
@@ -107,7 +107,7 @@ Public Class Form1
         ' The filter rewrites TextBox1.Text, so the text and its length are read again. Every
         ' later index depends on the filtered string.
         Text1 = TextBox1.Text
-        Delka = Val(Text1.Length)
+        Delka = Text1.Length
         Dim i As Integer
         ' Counts every unit letter or separator. The character and position kept are those of the
         ' last one found.
@@ -256,7 +256,7 @@ Public Class Form1
             VyslKonc = "E"
         End If
         If Delka > 1 And PocetPismen = 1 Then
-            DelkaText = Val(Text.Substring(PoziceOddelovace + 1).Length)
+            DelkaText = Text.Substring(PoziceOddelovace + 1).Length
             VyslCislo2 = Val(Text.Substring(0, PoziceOddelovace))
             ' The text after the letter becomes the fraction. "4n7" gives 4 + 7/10^1 = 4.7 with
             ' "n". With nothing after the letter, the length is 0 and Val("") is 0, so nothing is
