@@ -99,8 +99,8 @@ Public Class Form1
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         Dim Delka As Integer = TextBox1.TextLength
         Dim Text1 As String = TextBox1.Text
-        Dim Nasel0n As Boolean = False
-        Dim Nasel1n As Integer = 0
+        Dim NaselPismeno As Boolean = False
+        Dim PocetPismen As Integer = 0
         Dim Nasel1Znak As String = ""
         Dim Nasel1Pozice As Integer = 0
         Validace(Text1, Delka)
@@ -114,64 +114,64 @@ Public Class Form1
         For i = 0 To Delka - 1
             Select Case Text1.Chars(i)
                 Case "m"
-                    Nasel0n = True
-                    Nasel1n = Nasel1n + 1
+                    NaselPismeno = True
+                    PocetPismen = PocetPismen + 1
                     Nasel1Znak = "m"
                     Nasel1Pozice = i
                 Case "u"
-                    Nasel0n = True
-                    Nasel1n = Nasel1n + 1
+                    NaselPismeno = True
+                    PocetPismen = PocetPismen + 1
                     Nasel1Znak = "u"
                     Nasel1Pozice = i
                 Case "n"
-                    Nasel0n = True
-                    Nasel1n = Nasel1n + 1
+                    NaselPismeno = True
+                    PocetPismen = PocetPismen + 1
                     Nasel1Znak = "n"
                     Nasel1Pozice = i
                 Case "p"
-                    Nasel0n = True
-                    Nasel1n = Nasel1n + 1
+                    NaselPismeno = True
+                    PocetPismen = PocetPismen + 1
                     Nasel1Znak = "p"
                     Nasel1Pozice = i
                 Case "j"
-                    Nasel0n = True
-                    Nasel1n = Nasel1n + 1
+                    NaselPismeno = True
+                    PocetPismen = PocetPismen + 1
                     Nasel1Znak = "j"
                     Nasel1Pozice = i
                 Case "J"
-                    Nasel0n = True
-                    Nasel1n = Nasel1n + 1
+                    NaselPismeno = True
+                    PocetPismen = PocetPismen + 1
                     Nasel1Znak = "J"
                     Nasel1Pozice = i
                 Case "k"
-                    Nasel0n = True
-                    Nasel1n = Nasel1n + 1
+                    NaselPismeno = True
+                    PocetPismen = PocetPismen + 1
                     Nasel1Znak = "k"
                     Nasel1Pozice = i
                 Case "M"
-                    Nasel0n = True
-                    Nasel1n = Nasel1n + 1
+                    NaselPismeno = True
+                    PocetPismen = PocetPismen + 1
                     Nasel1Znak = "M"
                     Nasel1Pozice = i
                 Case "G"
-                    Nasel0n = True
-                    Nasel1n = Nasel1n + 1
+                    NaselPismeno = True
+                    PocetPismen = PocetPismen + 1
                     Nasel1Znak = "G"
                     Nasel1Pozice = i
                 Case ","
-                    Nasel0n = True
-                    Nasel1n = Nasel1n + 1
+                    NaselPismeno = True
+                    PocetPismen = PocetPismen + 1
                     Nasel1Znak = ","
                     Nasel1Pozice = i
                 Case "."
-                    Nasel0n = True
-                    Nasel1n = Nasel1n + 1
+                    NaselPismeno = True
+                    PocetPismen = PocetPismen + 1
                     Nasel1Znak = "."
                     Nasel1Pozice = i
             End Select
         Next
-        If Nasel0n = True Then
-            Varianta1(Text1, Delka, Nasel1n, Nasel1Znak, Nasel1Pozice)
+        If NaselPismeno = True Then
+            Varianta1(Text1, Delka, PocetPismen, Nasel1Znak, Nasel1Pozice)
         Else
             Varianta0(Text1, Delka)
         End If
